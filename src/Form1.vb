@@ -87,10 +87,10 @@ Public Class Form1
     End Sub
 
     Private Sub nyomtatas_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles nyomtatas.PrintPage
-        ' Drawn in points (72 to the inch, MarginBounds has 100): Mono's PostScript printing takes
-        ' the default unit for a point.
-        e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim bal = e.MarginBounds.Left * 0.72, y = e.MarginBounds.Top * 0.72, alja = e.MarginBounds.Bottom * 0.72
+        ' Mono's PostScript printing takes a unit for a point (1/72 inch), MarginBounds counts 1/100.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not nyomtatas.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
+        Dim bal = e.MarginBounds.Left, alja = e.MarginBounds.Bottom
+        Dim y As Single = e.MarginBounds.Top
         Dim magassag = betu.GetHeight(e.Graphics)
         oldal += 1
         ' The last line of the page is kept for the page number.

@@ -38,7 +38,7 @@ Public Class Form1Tests
     Public Sub HosszuListaMasodikOldalraNyomtat()
         Dim f = Megnyit({"NYELV;0", "TERV;1;5;4;90"}.Concat(Enumerable.Range(1, 80).Select(Function(i) "ALK;500;300;1;R" & i & ";;;;;;I")).ToArray())
         Application.DoEvents()
-        Dim kezdet = Now, mappa = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"), szoveg = ""
+        Dim kezdet = Now, mappa = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"), szoveg = ""
         f.nyomtatGomb.PerformClick()
         Do Until szoveg.Contains("R80 ") OrElse Now > kezdet.AddSeconds(60)
             Threading.Thread.Sleep(500)
