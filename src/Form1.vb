@@ -34,10 +34,11 @@ Public Class Form1
             Dim tablak, osszVagas As Integer
             Dim osszHossz, kihozatal As Double
             For Each t In tervek
-                tablak += Val(t(1))
-                osszHossz += Val(t(1)) * Val(t(2))
-                osszVagas += Val(t(1)) * Val(t(3))
-                kihozatal += Val(t(1)) * Val(t(4))
+                Dim tablaDb = Val(t(1))
+                tablak += tablaDb
+                osszHossz += tablaDb * Val(t(2))
+                osszVagas += tablaDb * Val(t(3))
+                kihozatal += tablaDb * Val(t(4))
             Next
 
             sorok.Clear()
