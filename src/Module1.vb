@@ -144,7 +144,7 @@ Module Module1
         uzenet(13, 1) = "VALORI GRESITE"
         uzenet(14, 1) = "IN LOCUL NR. DE DESEN SA SE PRINTEZE NR. DE ORDINE A PIESEI"
         uzenet(15, 1) = "ERORARE IN PROGRAM"
-        uzenet(16, 1) = "IESITI SI INCEPETI DIN NOU"
+        uzenet(16, 1) = " IESITI SI INCEPETI DIN NOU"
         uzenet(17, 1) = "IMPORTARE REUSITA"
         uzenet(18, 1) = "IMPORTAREA NU SE POATE REALIZA"
         uzenet(19, 1) = "CAMP ERONAT: LUNGIME---- LUNG"
