@@ -84,9 +84,6 @@ Module Module1
         uzenet(45, 0) = "A tervezés még nem készült el"
         uzenet(46, 0) = "Mégis ki akar lépni"
         uzenet(47, 0) = "A Változásokat eldobja"
-        ' Rows 69..85 are pieces of printed headers and summary lines that get joined together.
-        ' The leading and trailing spaces in them (for example rows 70, 71, 73, 75) do the
-        ' spacing, so trimming them runs the pieces together.
         uzenet(48, 0) = "Előbb jelölje ki az áthelyezni kívánt alkatrészt"
         uzenet(49, 0) = "Súlyos hiba történt"
         uzenet(50, 0) = "A Bemutató programban csak az első tábla rajza kerül kinyomtatásra"
@@ -96,7 +93,6 @@ Module Module1
         uzenet(54, 0) = "Kilépés az adatbevitelből a módositások mentése nélkül"
         uzenet(55, 0) = "Megnevezés megadása vagy kiválasztása, az új megnevezéssel a lista bővül"
         uzenet(56, 0) = "Darabjegyzék nyomtatása"
-        ' The gaps between the three column titles are part of the header layout.
         uzenet(57, 0) = "A módositott adatok elfogadása"
         uzenet(58, 0) = "Rajzszám megadása"
         uzenet(59, 0) = "A kiválasztott alkatrész hosszúsági és szélességi méretének cseréje"
@@ -109,6 +105,9 @@ Module Module1
         uzenet(66, 0) = "Az alkatrész tervezés során beforgatható: I-igen  / N-nem"
         uzenet(67, 0) = "Az élanyag helyének  kiválasztása"
         uzenet(68, 0) = "Az alkatrész hosszúsági méretének megadása mm-ben"
+        ' Rows 69..85 are pieces of printed headers and summary lines that get joined together.
+        ' The leading and trailing spaces in them (for example rows 70, 71, 73, 75) do the
+        ' spacing, so trimming them runs the pieces together.
         uzenet(69, 0) = "tábla"
         uzenet(70, 0) = "mm-es vágással "
         uzenet(71, 0) = " mm szélvágással"
@@ -119,6 +118,7 @@ Module Module1
         uzenet(76, 0) = " terv"
         uzenet(77, 0) = "Munkaszám: "
         uzenet(78, 0) = "Határidő: "
+        ' The gaps between the three column titles are part of the header layout.
         uzenet(79, 0) = "Vágáshossz   Vágás db    Kihozatal"
         uzenet(80, 0) = " Darabjegyzék"
         uzenet(81, 0) = ". oldal"
