@@ -6,7 +6,7 @@ Imports System
 Namespace My.Resources
     
     '''<summary>
-    '''  Egy erősen készelt erőforrásosztály, amely stringeket keres lekérdezésekhez stb.
+    '''  Egy erősen típusos erőforrásosztály, amely stringeket keres lekérdezésekhez stb.
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
